@@ -1,5 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class EditActionParameters
+    Inherits System.Windows.Forms.Form
 
   'Required by the Windows Form Designer
   Private components As System.ComponentModel.IContainer
@@ -83,6 +84,10 @@ Partial Class EditActionParameters
         Me.RedoToolStripMenuItem.Size = New System.Drawing.Size(159, 22)
         Me.RedoToolStripMenuItem.Text = "Redo"
         Me.RedoToolStripMenuItem.Visible = False
+        '
+        'EditActionParameters
+        '
+        Me.Controls.Add(Me.InfoLabel)
 
     End Sub
     Friend WithEvents InfoLabel As System.Windows.Forms.Label

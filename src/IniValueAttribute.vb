@@ -1,6 +1,18 @@
 Imports System.Text.RegularExpressions
 
 ''' <summary>
+''' The conversions an <see cref="IniValueAttribute"/> uses between a field's value and its text.
+''' </summary>
+Public Enum IniSerializationType
+    [String]
+    [Integer]
+    [Double]
+    [Boolean]
+    [Date]
+    Dictionary
+End Enum
+
+''' <summary>
 ''' Marks a settings field with its INI section, key and the conversion used to read and write its
 ''' text value.
 ''' </summary>
@@ -65,13 +77,13 @@ Public Class IniValueAttribute
                 If Boolean.TryParse(Text, boolResult) Then Return boolResult Else Return False
 
             Case IniSerializationType.Date
-                If Date.TryParse(Text, dateResult) Then Return dateResult Else Return DateTime.MinValue
+                If Date.TryParseExact(Text, "dd.MM.yyyy HH:mm", Nothing, Globalization.DateTimeStyles.None, dateResult) Then Return dateResult Else Return DateTime.MinValue
 
             Case IniSerializationType.Dictionary
                 Dim dict As New Dictionary(Of String, String)
-                ' ToString writes lines with AppendLine, so splitting on CR leaves a leading LF
-                ' that Trim removes: "a:1" CR LF "b:2" gives keys a and b.
-                Dim lines() As String = Text.Split(ControlChars.Cr)
+                ' ToString writes lines with AppendLine, so splitting on LF leaves any CR before
+                ' it, which Trim removes: "a:1" CR LF "b:2" and "a:1" LF "b:2" give keys a and b.
+                Dim lines() As String = Text.Split(ControlChars.Lf)
                 For Each line As String In lines
                     ' Only the first colon splits, so values may contain colons; lines without one
                     ' are skipped, and a repeated key makes Add throw.

@@ -47,6 +47,7 @@ Partial Class RSEditMultiLineParam
         '
         'OkButton
         '
+        Me.OkButton.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.OkButton.Location = New System.Drawing.Point(372, 202)
         Me.OkButton.Name = "OkButton"
         Me.OkButton.Size = New System.Drawing.Size(75, 23)

@@ -3,8 +3,8 @@ Imports System.Threading
 
 Public Class RSFeedback
     Public SendToList As String
+    Public MailServer As String = "smtp.gmail.com"
     Private AttachmentFile As Attachment
-    Private mail As New MailMessage
     Private trd As Thread
     Private MessageWasSent As Boolean = False
     Private OutOfThread As Boolean = False
@@ -17,14 +17,14 @@ Public Class RSFeedback
     ''' </summary>
     Protected Function SendMail(ByVal SendTo As String, ByVal Subject As String, ByVal Body As String) As Boolean
 
-        ' mail is a field, so every call adds another recipient to the same message.
+        Dim mail As New MailMessage
         mail.To.Add(SendTo)
-        mail.From = New MailAddress("")
+        mail.From = mail.To(0)
         mail.Subject = Subject
         mail.Body = Body
         mail.IsBodyHtml = True
         Dim mailer As New SmtpClient
-        mailer.Host = "smtp.gmail.com"
+        mailer.Host = MailServer
         mailer.EnableSsl = True
 
         mailer.Credentials = New System.Net.NetworkCredential("", "")

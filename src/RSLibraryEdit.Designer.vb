@@ -489,6 +489,40 @@ Public WithEvents _mnuNew_8 As System.Windows.Forms.ToolStripMenuItem
         Me.UpdateButton.TabIndex = 55
         Me.UpdateButton.Text = "Update"
         Me.UpdateButton.UseVisualStyleBackColor = True
+        '
+        'RSLibraryEdit
+        '
+        Me.ClientSize = New System.Drawing.Size(595, 550)
+        Me.Controls.Add(Me.Text9)
+        Me.Controls.Add(Me.Text8)
+        Me.Controls.Add(Me.Text6)
+        Me.Controls.Add(Me.cboForUser)
+        Me.Controls.Add(Me.cboReturn)
+        Me.Controls.Add(Me.Text7)
+        Me.Controls.Add(Me.Text5)
+        Me.Controls.Add(Me.Text4)
+        Me.Controls.Add(Me.Text3)
+        Me.Controls.Add(Me.Text2)
+        Me.Controls.Add(Me.Text1)
+        Me.Controls.Add(Me.Command3)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.lblLibTag)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.UpdateButton)
+        Me.Controls.Add(Me.MainMenu1)
+        Me.MainMenuStrip = Me.MainMenu1
+        Me.Name = "RSLibraryEdit"
+        Me.MainMenu1.ResumeLayout(False)
+        Me.MainMenu1.PerformLayout()
     End Sub
 #End Region
 End Class

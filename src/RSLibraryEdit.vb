@@ -8,7 +8,7 @@ Public Class RSLibraryEdit
     End Sub
 
 
-    Private Sub RSLibraryEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RSLibraryEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Items go in before Text is set so the drop-down lists can select "True".
         cboReturn.Items.Add("True")
         cboReturn.Items.Add("False")
@@ -127,6 +127,7 @@ Public Class RSLibraryEdit
     End Sub
 
     Private Sub _mnuNew_8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _mnuNew_8.Click
+        Me.Close()
     End Sub
     Public Sub ShowDetails(ByVal sTag As String)
        

@@ -580,8 +580,8 @@ Public Class TextParser
                     key = valuePair.Trim
                     value = Nothing
                 End If
-                ' Repeated keys are skipped, so the first occurrence wins.
-                If Not MyBase.ContainsKey(key) Then MyBase.Add(key, value)
+                ' Empty and repeated keys are skipped, so the first occurrence wins.
+                If key.Length > 0 AndAlso Not MyBase.ContainsKey(key) Then MyBase.Add(key, value)
             Next valuePair
         End If
 
@@ -611,6 +611,7 @@ Public Class TextParser
                 m_Expression &= Delimiter & valuePair & [Operator] & value
             End If
         Next valuePair
+        If m_Expression.Length > 0 Then m_Expression = m_Expression.Substring(Delimiter.Length)
         m_Expression = m_Expression.Trim
 
     End Sub

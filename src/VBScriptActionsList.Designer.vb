@@ -1,5 +1,6 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class VBScriptActionsList
+    Inherits System.Windows.Forms.Form
 
 	'Required by the Windows Form Designer
 	Private components As System.ComponentModel.IContainer
@@ -33,6 +34,10 @@ Partial Class VBScriptActionsList
         '
         Me.VBScriptActions.Text = "VB Script Actions"
         Me.VBScriptActions.Width = 230
+        '
+        'VBScriptActionsList
+        '
+        Me.Controls.Add(Me.ActionsListView)
 
     End Sub
     Friend WithEvents ActionsListView As System.Windows.Forms.ListView

@@ -17,6 +17,9 @@ Namespace ControlArrayClasses
 
         Public Sub ReNew()
             HostForm.SuspendLayout()
+            For Each d As Control In List
+                HostForm.Controls.Remove(d)
+            Next
             List.Clear()
             HostForm.ResumeLayout(False)
             HostForm.PerformLayout()

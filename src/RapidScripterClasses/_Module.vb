@@ -356,6 +356,18 @@ Namespace RapidScripterClasses
         End Property
 
     End Class
+    <System.Serializable()> _
+    Public Class CNMethods
+        Inherits CollectionBase
+    End Class
+    <System.Serializable()> _
+    Public Class CNStatements
+        Inherits CollectionBase
+    End Class
+    <System.Serializable()> _
+    Public Class CNEnumerations
+        Inherits CollectionBase
+    End Class
 #End Region
 End Namespace
 
@@ -375,6 +387,7 @@ Namespace ControlArrayClasses
         Public Sub ReNew()
             HostForm.SuspendLayout()
             For Each d As Object In List
+                HostForm.Controls.Remove(d)
             Next
             List.Clear()
             HostForm.ResumeLayout(False)
@@ -443,6 +456,7 @@ Namespace ControlArrayClasses
         Public Sub ReNew()
             HostForm.SuspendLayout()
             For Each d As Object In List
+                HostForm.Controls.Remove(d)
             Next
             List.Clear()
             HostForm.ResumeLayout(False)
@@ -517,6 +531,7 @@ Namespace ControlArrayClasses
         Public Sub ReNew()
             HostForm.SuspendLayout()
             For Each d As Object In List
+                HostForm.Controls.Remove(d)
             Next
             List.Clear()
             HostForm.ResumeLayout(False)
@@ -543,6 +558,7 @@ Namespace ControlArrayClasses
             d.Tag = List.Count
 
             AddHandler d.SelectedIndexChanged, AddressOf SelectedIndexChangeHandler
+            AddHandler d.LostFocus, AddressOf LostFocusHandler
             Return d
         End Function
 
