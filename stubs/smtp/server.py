@@ -17,8 +17,11 @@ certs = os.path.expanduser('~/.config/delo2mail-smtp')
 cert, key = os.path.join(certs, 'cert.pem'), os.path.join(certs, 'key.pem')
 if not os.path.exists(cert):
     os.makedirs(certs, exist_ok=True)
-    subprocess.run(['openssl', 'req', '-x509', '-newkey', 'rsa:2048', '-nodes', '-days', '3650', '-subj', '/CN=localhost',
-                    '-addext', 'subjectAltName=DNS:localhost', '-keyout', key, '-out', cert], check=True, capture_output=True)
+    # A subject of its own, so that Mono's store, which files certificates by subject, keeps it apart
+    # from an older one for localhost.
+    subprocess.run(['openssl', 'req', '-x509', '-newkey', 'rsa:2048', '-nodes', '-days', '3650',
+                    '-subj', '/CN=localhost/O=stand-in %d' % time.time(), '-addext', 'subjectAltName=DNS:localhost',
+                    '-keyout', key, '-out', cert], check=True, capture_output=True)
     subprocess.run(['cert-sync', '--user', cert], check=True, capture_output=True)
 
 context = ssl.SSLContext(ssl.PROTOCOL_TLS_SERVER)
