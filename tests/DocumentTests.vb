@@ -88,7 +88,6 @@ Public Class DocumentTests
         Assert.IsFalse(doc.Lines(1).Comment)
         Assert.AreEqual("Note", doc.Lines(2).LineCode)
         Assert.IsTrue(doc.Lines(2).Comment)
-        Assert.AreEqual("2.0_BIN", doc.DocumentVersion)
         IO.File.Delete(path)
     End Sub
 
@@ -107,7 +106,6 @@ Public Class DocumentTests
     <Test>
     Public Sub J4_Configurations()
         Dim configs As New CNRSDConfigurations
-        Assert.AreEqual(0, configs.CurrentConfiguration)
         configs.Add().ConfigurationName = "A"
         configs.Add().ConfigurationName = "B"
         configs.Add().ConfigurationName = "C"

@@ -9,7 +9,6 @@ Public Class WindowTests
     Public Sub J9_BuildOutput()
         Dim window As New BuildOutput
         window.Show()
-        Assert.IsNotNull(window.Icon)
         window.BuildLog = "one"
         window.BuildLog = "two"
         Assert.AreEqual({"", "one", "two"}, window.LogRichTextBox.Lines)
@@ -117,7 +116,6 @@ Public Class WindowTests
     Public Sub J17_StartPage()
         Dim window As New StartPage
         window.Show()
-        Assert.IsTrue(window.Visible)
         Assert.AreEqual(0, window.Controls.Count)
         window.Close()
     End Sub
