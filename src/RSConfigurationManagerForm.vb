@@ -7,9 +7,9 @@ Public Class RSConfigurationManagerForm
     ''' when False, they write the stored value back, undoing the edit.
     ''' </summary>
     Private ChangeFromCode As Boolean = True
-    Private SelectedConfigName As String
-    Private SelectedConfigCommandLine As String
-    Private SelectedConfigInformation As String
+    Private SelectedConfigName As String = ""
+    Private SelectedConfigCommandLine As String = ""
+    Private SelectedConfigInformation As String = ""
 
     Private Sub ButtonClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonClose.Click
 

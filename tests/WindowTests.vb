@@ -56,6 +56,20 @@ Public Class WindowTests
     End Sub
 
     <Test>
+    Public Sub J11_ReadOnlyEditWithNothingStored()
+        Dim window As New RSConfigurationManagerForm
+        window.Show()
+        window.ComboBoxAllConfigurations.Items.AddRange({"Debug", "Release", "<New>"})
+        window.ComboBoxAllConfigurations.SelectedIndex = 0
+        For Each box As TextBox In {window.TextBoxConfigurationName, window.TextBoxCommandLine, window.TextBoxInformation}
+            box.Text = "x"
+            Assert.AreEqual("", box.Text, box.Name)
+        Next
+        Assert.IsTrue(window.Visible)
+        window.Close()
+    End Sub
+
+    <Test>
     Public Sub J12_LibraryEditor()
         Dim window As New RSLibraryEdit
         window.Show()
