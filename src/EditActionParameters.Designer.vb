@@ -88,6 +88,7 @@ Partial Class EditActionParameters
         'EditActionParameters
         '
         Me.Controls.Add(Me.InfoLabel)
+        Me.MenuEditOptions.ResumeLayout(False)
 
     End Sub
     Friend WithEvents InfoLabel As System.Windows.Forms.Label

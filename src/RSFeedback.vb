@@ -34,6 +34,8 @@ Public Class RSFeedback
         Catch ex As Exception
             MsgBox("Rapid Scripter was unable to communicate with the server. Either the internet connection is not available or a firewall is blocking connectivity." & vbCrLf & "Try again later or visit http://www.product-blog.example to post the details.", MsgBoxStyle.Exclamation, "Communication failure!")
             Return False
+        Finally
+            mailer.Dispose()
         End Try
     End Function
 
@@ -52,7 +54,7 @@ Public Class RSFeedback
 
         ' The UI thread stays in this loop until the worker sets OutOfThread.
         Do
-            If OutOfThread = True Then
+            If Volatile.Read(OutOfThread) = True Then
                 If MessageWasSent Then
                     Me.Close()
                 Else
@@ -72,7 +74,7 @@ Public Class RSFeedback
         ' MessageWasSent is set before OutOfThread, so the loop reads the final result once it
         ' sees OutOfThread True.
         MessageWasSent = SendMail(SendToList, ThreadSubject, ThreadContent)
-        OutOfThread = True
+        Volatile.Write(OutOfThread, True)
 
     End Sub
 End Class

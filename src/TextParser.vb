@@ -158,7 +158,7 @@ Public Class TextParser
             ' SortedList returns Nothing for a missing key and Convert.ToString turns Nothing into
             ' an empty string, so a missing key and a key without a value both read as "". The key
             ' is not trimmed here.
-            Return Convert.ToString(MyBase.Item(key))
+            Return Unqualified(Convert.ToString(MyBase.Item(key)))
 
         End Get
     End Property
@@ -241,10 +241,10 @@ Public Class TextParser
         If value Is Nothing OrElse value.Trim.Length = 0 Then
             Expression &= Delimiter & key
         Else
-            ' The value is wrapped in the qualifier when it holds the delimiter past its first
-            ' character, or the qualifier anywhere. With an empty qualifier IndexOf returns 0, so
-            ' the test passes but the wrapping adds nothing.
-            If (Me.IgnoreCase AndAlso value.ToUpper.IndexOf(Me.Delimiter.ToUpper) > 0) OrElse (Me.IgnoreCase AndAlso value.ToUpper.IndexOf(Me.Qualifier.ToUpper) >= 0) OrElse (Not Me.IgnoreCase AndAlso value.IndexOf(Me.Delimiter) > 0) OrElse (Not Me.IgnoreCase AndAlso value.IndexOf(Me.Qualifier) >= 0) Then
+            ' The value is wrapped in the qualifier when it holds the delimiter or the qualifier
+            ' anywhere. With an empty qualifier IndexOf returns 0, so the test passes but the
+            ' wrapping adds nothing.
+            If (Me.IgnoreCase AndAlso value.ToUpper.IndexOf(Me.Delimiter.ToUpper) >= 0) OrElse (Me.IgnoreCase AndAlso value.ToUpper.IndexOf(Me.Qualifier.ToUpper) >= 0) OrElse (Not Me.IgnoreCase AndAlso value.IndexOf(Me.Delimiter) >= 0) OrElse (Not Me.IgnoreCase AndAlso value.IndexOf(Me.Qualifier) >= 0) Then
                 Expression &= Delimiter & key & [Operator] & Qualifier & value & Qualifier
             Else
                 Expression &= Delimiter & key & [Operator] & value
@@ -305,7 +305,7 @@ Public Class TextParser
     ''' <returns>The value at the specified index of the <see cref="TextParser">TextParser</see>.</returns>
     Public Function GetByIndex(ByVal index As Integer) As String
 
-        Return Convert.ToString(MyBase.GetByIndex(index))
+        Return Unqualified(Convert.ToString(MyBase.GetByIndex(index)))
 
     End Function
 
@@ -371,7 +371,7 @@ Public Class TextParser
     Public Overloads Sub Remove(ByVal key As String)
 
         If Me.ContainsKey(key) Then
-            MyBase.Remove(key)
+            MyBase.Remove(key.Trim)
             ' Rebuilds Expression so the text no longer lists the removed key.
             Sort()
         Else
@@ -519,13 +519,14 @@ Public Class TextParser
             ' The qualifier test comes first and toggles the in-quote state; a delimiter splits
             ' only outside quotes. Qualifier characters stay in the token: a="x y" b with a space
             ' delimiter gives the tokens a="x y" and b.
-            If Not String.IsNullOrEmpty(qualifier) AndAlso String.Compare(expression.Substring(i, qualifier.Length), qualifier, ignoreCase) = 0 Then
+            If Not String.IsNullOrEmpty(qualifier) AndAlso String.Compare(expression, i, qualifier, 0, qualifier.Length, ignoreCase) = 0 Then
                 inQualifier = Not inQualifier
-            ElseIf Not inQualifier AndAlso Not delimiter Is Nothing AndAlso String.Compare(expression.Substring(i, delimiter.Length), delimiter, ignoreCase) = 0 Then
+            ElseIf Not inQualifier AndAlso Not delimiter Is Nothing AndAlso String.Compare(expression, i, delimiter, 0, delimiter.Length, ignoreCase) = 0 Then
                 ' Adjacent delimiters give an empty token, and a leading delimiter gives an empty
-                ' first token.
+                ' first token. A delimiter of several characters is skipped whole.
                 result.Add(expression.Substring(tokenStart, i - tokenStart))
                 count = count + 1
+                If delimiter.Length > 1 Then i += delimiter.Length - 1
                 tokenStart = i + 1
             End If
         Next
@@ -575,7 +576,7 @@ Public Class TextParser
                 ' whole token the key, with value Nothing.
                 If operatorPosition > 0 Then
                     key = valuePair.Substring(0, operatorPosition).Trim
-                    value = valuePair.Substring(operatorPosition + 1).Trim
+                    value = valuePair.Substring(operatorPosition + [Operator].Length).Trim
                 Else
                     key = valuePair.Trim
                     value = Nothing
@@ -601,10 +602,10 @@ Public Class TextParser
 
         ' Writes m_Expression directly, since the Expression setter would parse and call Sort
         ' again. Values are written as stored; a value parsed from quoted text still carries its
-        ' qualifier characters, so the quoting survives the rebuild.
+        ' qualifier characters, which Item drops, so the quoting survives the rebuild.
         m_Expression = String.Empty
         For Each valuePair As String In keys
-            value = Item(valuePair)
+            value = Convert.ToString(MyBase.Item(valuePair))
             If value Is Nothing OrElse value.Length = 0 Then
                 m_Expression &= Delimiter & valuePair
             Else
@@ -615,6 +616,18 @@ Public Class TextParser
         m_Expression = m_Expression.Trim
 
     End Sub
+
+    ''' <summary>
+    '''     Returns a stored value without the qualifiers that quote it in the expression.
+    ''' </summary>
+    Private Function Unqualified(ByVal value As String) As String
+
+        If Qualifier.Length > 0 AndAlso value.Length >= 2 * Qualifier.Length AndAlso value.StartsWith(Qualifier, StringComparison.Ordinal) AndAlso value.EndsWith(Qualifier, StringComparison.Ordinal) Then
+            Return value.Substring(Qualifier.Length, value.Length - 2 * Qualifier.Length)
+        End If
+        Return value
+
+    End Function
 
 #End Region
 

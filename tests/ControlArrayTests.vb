@@ -36,6 +36,7 @@ Public Class ControlArrayTests
         Dim fresh As Control = CType(array, IList)(0)
         Assert.AreSame(fresh, host.Controls(0))
         Assert.AreNotSame(first, fresh)
+        Assert.IsTrue(first.IsDisposed)
         Assert.IsFalse(fresh.Visible)
     End Sub
 

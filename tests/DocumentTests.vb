@@ -152,4 +152,26 @@ Public Class DocumentTests
         Assert.AreEqual(0, missing.Methods.Count)
         IO.File.Delete(path)
     End Sub
+
+    <Serializable>
+    Public Class Stranger
+        Public Shared Built As Boolean
+
+        <Runtime.Serialization.OnDeserialized>
+        Private Sub Done(ByVal context As Runtime.Serialization.StreamingContext)
+            Built = True
+        End Sub
+    End Class
+
+    <Test>
+    Public Sub FilesBuildOnlyTheirOwnClasses()
+        Dim path As String = TempFile()
+        Using file As IO.Stream = IO.File.Create(path)
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(file, New Stranger)
+        End Using
+        Assert.AreEqual(0, New CNRSDocument(path).Lines.Count)
+        Assert.Throws(Of Runtime.Serialization.SerializationException)(Sub() Call New CNRSVBSLibrary().LoadFromFile(path))
+        Assert.IsFalse(Stranger.Built)
+        IO.File.Delete(path)
+    End Sub
 End Class

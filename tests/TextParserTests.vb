@@ -14,8 +14,13 @@ Public Class TextParserTests
     Public Sub CustomDelimiterQualifierAndOperator()
         Dim parser As New TextParser("b:2;a:'x;y';c", ";", "'", ":")
         Assert.AreEqual({"a", "b", "c"}, parser.GetKeyList())
-        Assert.AreEqual("'x;y'", parser("a"))
+        Assert.AreEqual("x;y", parser("a"))
         Assert.AreEqual("a:'x;y';b:2;c", parser.Expression)
+
+        Dim wide As New TextParser("b:=2&&a:=''x&&y''", "&&", "''", ":=")
+        Assert.AreEqual({"a", "b"}, wide.GetKeyList())
+        Assert.AreEqual({"x&&y", "2"}, {wide("a"), wide("b")})
+        Assert.AreEqual("a:=''x&&y''&&b:=2", wide.Expression)
 
         Dim empty As New TextParser("", ",", "'", "=")
         empty.Add("k", "v")
@@ -31,7 +36,9 @@ Public Class TextParserTests
         parser.Add("c", "say ""hi""")
         parser.Add("d", " ")
         parser.Add("e", "plain")
-        Assert.AreEqual("a=1 b=""x y"" c=""say ""hi"""" d e=plain", parser.Expression)
+        parser.Add("f", " lead")
+        Assert.AreEqual("a=1 b=""x y"" c=""say ""hi"""" d e=plain f="" lead""", parser.Expression)
+        Assert.AreEqual({"x y", "say ""hi""", " lead"}, {parser("b"), parser.GetByIndex(2), parser("f")})
         Assert.Throws(Of ArgumentException)(Sub() parser.Add("a", "2"))
         Assert.Throws(Of ArgumentException)(Sub() parser.Delimiter = "")
     End Sub

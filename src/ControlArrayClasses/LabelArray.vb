@@ -19,6 +19,7 @@ Namespace ControlArrayClasses
             HostForm.SuspendLayout()
             For Each d As Control In List
                 HostForm.Controls.Remove(d)
+                d.Dispose()
             Next
             List.Clear()
             HostForm.ResumeLayout(False)

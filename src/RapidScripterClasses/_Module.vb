@@ -20,17 +20,20 @@ Namespace RapidScripterClasses
             If System.IO.File.Exists(sFileName) Then
                 Dim fStream As System.IO.Stream = System.IO.File.OpenRead(sFileName)
                 Dim sSerializer As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                sSerializer.Binder = New CNRSBinder
 
                 Dim tmpRSVBSLibrary As New CNRSVBSLibrary
-                tmpRSVBSLibrary = sSerializer.Deserialize(fStream)
-                mvarLibraryVersion = tmpRSVBSLibrary.LibraryVersion
-                mvarAuthorName = tmpRSVBSLibrary.AuthorName
-                m_colMethods = tmpRSVBSLibrary.Methods
-                m_colStatements = tmpRSVBSLibrary.Statements
-                m_colEnumerations = tmpRSVBSLibrary.Enumerations
-                tmpRSVBSLibrary = Nothing
-
-                fStream.Close()
+                Try
+                    tmpRSVBSLibrary = sSerializer.Deserialize(fStream)
+                    mvarLibraryVersion = tmpRSVBSLibrary.LibraryVersion
+                    mvarAuthorName = tmpRSVBSLibrary.AuthorName
+                    m_colMethods = tmpRSVBSLibrary.Methods
+                    m_colStatements = tmpRSVBSLibrary.Statements
+                    m_colEnumerations = tmpRSVBSLibrary.Enumerations
+                    tmpRSVBSLibrary = Nothing
+                Finally
+                    fStream.Close()
+                End Try
             End If
         End Sub
 
@@ -279,6 +282,7 @@ Namespace RapidScripterClasses
         Public Sub LoadFromFile(ByVal sFileName As String)
             Dim xDoc As New System.Xml.XmlDocument
             Dim sSerializer As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
+            sSerializer.Binder = New CNRSBinder
             Dim iDocument As New CNRSDocument
             Dim x As Integer = 0
             Dim y As Integer = 0
@@ -315,6 +319,7 @@ Namespace RapidScripterClasses
                         End If
                     Catch
                         fsIn.Close()
+                        iDocument = New CNRSDocument
                         MsgBox(sFileName & " is not a valid Rapid Scripter Document file.", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Error opening file")
                     End Try
                 End Try
@@ -368,6 +373,22 @@ Namespace RapidScripterClasses
     Public Class CNEnumerations
         Inherits CollectionBase
     End Class
+    ''' <summary>
+    ''' Lets a document or library file build only the classes of this namespace and the collections
+    ''' they hold; any other type in the file stops the load with a SerializationException.
+    ''' </summary>
+    Friend Class CNRSBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            Dim tType As Type = Nothing
+            If typeName.StartsWith(GetType(CNRSBinder).Namespace & ".") Then tType = GetType(CNRSBinder).Assembly.GetType(typeName)
+            If typeName = GetType(Collection).FullName Then tType = GetType(Collection)
+            If typeName = GetType(ArrayList).FullName Then tType = GetType(ArrayList)
+            If tType Is Nothing Then Throw New System.Runtime.Serialization.SerializationException(typeName & " is not allowed in this file.")
+            Return tType
+        End Function
+    End Class
 #End Region
 End Namespace
 
@@ -388,6 +409,7 @@ Namespace ControlArrayClasses
             HostForm.SuspendLayout()
             For Each d As Object In List
                 HostForm.Controls.Remove(d)
+                d.Dispose()
             Next
             List.Clear()
             HostForm.ResumeLayout(False)
@@ -457,6 +479,7 @@ Namespace ControlArrayClasses
             HostForm.SuspendLayout()
             For Each d As Object In List
                 HostForm.Controls.Remove(d)
+                d.Dispose()
             Next
             List.Clear()
             HostForm.ResumeLayout(False)
@@ -532,6 +555,7 @@ Namespace ControlArrayClasses
             HostForm.SuspendLayout()
             For Each d As Object In List
                 HostForm.Controls.Remove(d)
+                d.Dispose()
             Next
             List.Clear()
             HostForm.ResumeLayout(False)
