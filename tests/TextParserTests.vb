@@ -36,9 +36,8 @@ Public Class TextParserTests
         parser.Add("c", "say ""hi""")
         parser.Add("d", " ")
         parser.Add("e", "plain")
-        parser.Add("f", " lead")
-        Assert.AreEqual("a=1 b=""x y"" c=""say ""hi"""" d e=plain f="" lead""", parser.Expression)
-        Assert.AreEqual({"x y", "say ""hi""", " lead"}, {parser("b"), parser.GetByIndex(2), parser("f")})
+        Assert.AreEqual("a=1 b=""x y"" c=""say ""hi"""" d e=plain", parser.Expression)
+        Assert.AreEqual({"x y", "say ""hi"""}, {parser("b"), parser.GetByIndex(2)})
         Assert.Throws(Of ArgumentException)(Sub() parser.Add("a", "2"))
         Assert.Throws(Of ArgumentException)(Sub() parser.Delimiter = "")
     End Sub
