@@ -78,7 +78,7 @@ Public Class TextParser
     Public Property Delimiter() As String
         Get
 
-            Return CStr(m_Delimiter)
+            Return m_Delimiter
 
         End Get
         Set(ByVal Value As String)
@@ -106,7 +106,7 @@ Public Class TextParser
     Public Property Expression() As String
         Get
 
-            Return CStr(m_Expression)
+            Return m_Expression
 
         End Get
         Set(ByVal Value As String)
@@ -133,7 +133,7 @@ Public Class TextParser
     Public Property IgnoreCase() As Boolean
         Get
 
-            Return CBool(m_IgnoreCase)
+            Return m_IgnoreCase
 
         End Get
         Set(ByVal Value As Boolean)
@@ -171,7 +171,7 @@ Public Class TextParser
     Public Property [Operator]() As String
         Get
 
-            Return CStr(m_Operator)
+            Return m_Operator
 
         End Get
         Set(ByVal Value As String)
@@ -197,7 +197,7 @@ Public Class TextParser
     Public Property Qualifier() As String
         Get
 
-            Return CStr(m_Qualifier)
+            Return m_Qualifier
 
         End Get
         Set(ByVal Value As String)
