@@ -512,7 +512,6 @@ Public Class TextParser
         Dim inQualifier As Boolean
         Dim tokenStart As Integer
         Dim result As New ArrayList()
-        Dim count As Integer = 0
         Dim i As Integer
 
         For i = 0 To expression.Length - 1
@@ -525,7 +524,6 @@ Public Class TextParser
                 ' Adjacent delimiters give an empty token, and a leading delimiter gives an empty
                 ' first token. A delimiter of several characters is skipped whole.
                 result.Add(expression.Substring(tokenStart, i - tokenStart))
-                count = count + 1
                 If delimiter.Length > 1 Then i += delimiter.Length - 1
                 tokenStart = i + 1
             End If
